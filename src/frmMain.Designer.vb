@@ -50,7 +50,7 @@ Partial Class frmMain
         Me.TabZoznamPozvanok = New System.Windows.Forms.TabPage
         Me.Label21 = New System.Windows.Forms.Label
         Me.Label20 = New System.Windows.Forms.Label
-        Me.grdview = New System.Windows.Forms.DataGridView
+        Me.grdview = New DeleteKeyDataGridView
         Me.pkid = New System.Windows.Forms.DataGridViewTextBoxColumn
         Me.phone = New System.Windows.Forms.DataGridViewTextBoxColumn
         Me.dt = New System.Windows.Forms.DataGridViewTextBoxColumn
@@ -1099,7 +1099,7 @@ Partial Class frmMain
     Friend WithEvents Label18 As System.Windows.Forms.Label
     Friend WithEvents Label19 As System.Windows.Forms.Label
     Friend WithEvents txtEmailPozvanka As System.Windows.Forms.TextBox
-    Friend WithEvents grdview As System.Windows.Forms.DataGridView
+    Friend WithEvents grdview As DeleteKeyDataGridView
     Friend WithEvents GroupBox6 As System.Windows.Forms.GroupBox
     Friend WithEvents chckUnsent As System.Windows.Forms.CheckBox
     Friend WithEvents chckSent As System.Windows.Forms.CheckBox
