@@ -15,6 +15,9 @@ Namespace My
             Me.EnableVisualStyles = True
             Me.SaveMySettingsOnExit = True
             Me.ShutdownStyle = Global.Microsoft.VisualBasic.ApplicationServices.ShutdownMode.AfterMainFormCloses
+            'Under Mono a service call made on a thread with the Windows Forms synchronization context
+            'now and then waits for a callback posted to that blocked thread, until it times out.
+            Global.System.Windows.Forms.WindowsFormsSynchronizationContext.AutoInstall = False
         End Sub
         
         <Global.System.Diagnostics.DebuggerStepThroughAttribute()>  _
