@@ -78,6 +78,7 @@ Public Class GatewayService
         SyncLock data
             data.Tables("sms").Rows.Add(phone, text)
             Save()
+            Console.WriteLine("SMS from " & phone & " arrived: " & text)
         End SyncLock
     End Sub
 
