@@ -10,11 +10,16 @@ Public Class FrmMainTests
         h.Dispose()
     End Sub
 
+    ' The program opened with the given registry values on the stand-in's data.
+    Function OpenWith(ByVal ok As String, ByVal key As String, ByVal typesOf As String, ByVal ParamArray rows() As String) As frmMain
+        h.StartGateway(typesOf, rows)
+        Harness.SetRegistry(ok, key)
+        Return h.Open()
+    End Function
+
     ' Consent and a key: the program opens unlocked on the new-invitation page.
     Function OpenUnlocked(ByVal ParamArray rows() As String) As frmMain
-        h.StartGateway(Harness.Key, rows)
-        Harness.SetRegistry("1", Harness.Key)
-        Return h.Open()
+        Return OpenWith("1", Harness.Key, Harness.Key, rows)
     End Function
 
     ' The pkid column of the invitation list, top to bottom.
@@ -24,9 +29,7 @@ Public Class FrmMainTests
 
     <Fact>
     Sub Start_FirstRunShowsTermsAndCode_ConsentAndKeyLoadTheFirstPage()
-        h.StartGateway(Harness.Key)
-        Harness.SetRegistry(Nothing, Nothing)
-        Dim f As frmMain = h.Open()
+        Dim f As frmMain = OpenWith(Nothing, Nothing, Harness.Key)
         Assert.Equal(3, f.Tab.SelectedIndex)
         Dim code As Text.RegularExpressions.Match = Text.RegularExpressions.Regex.Match(f.lblCode.Text, "^vp ([A-P]{4})$")
         Assert.True(code.Success, f.lblCode.Text)
@@ -42,9 +45,7 @@ Public Class FrmMainTests
 
     <Fact>
     Sub Terms_AcceptStoresConsent_RefuseWithdrawsIt()
-        h.StartGateway(Harness.Key)
-        Harness.SetRegistry(Nothing, Nothing)
-        Dim f As frmMain = h.Open()
+        Dim f As frmMain = OpenWith(Nothing, Nothing, Harness.Key)
         Assert.Equal(1, h.Answering(DialogResult.OK, Sub() f.BtnAkceptujem.PerformClick()))
         Assert.Equal("1", Harness.RegistryValue("OK"))
         Assert.Equal(2, f.Tab.SelectedIndex)
@@ -58,9 +59,7 @@ Public Class FrmMainTests
 
     <Fact>
     Sub Activation_KeyStoredOnlyOnceTheSmsHasArrived()
-        h.StartGateway("")
-        Harness.SetRegistry("1", Nothing)
-        Dim f As frmMain = h.Open()
+        Dim f As frmMain = OpenWith("1", Nothing, "")
         Assert.Equal(2, f.Tab.SelectedIndex)
         Assert.Equal(1, h.Answering(DialogResult.OK, Sub() f.btnActivate.PerformClick()))
         Assert.Equal("", Harness.RegistryValue("Key"))
