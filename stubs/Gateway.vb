@@ -156,15 +156,17 @@ Public Class GatewayService
     ' Reading the account's invitations first sends those whose time has come: to the console.
     Public Function search(ByVal ac As String, ByVal bSent As Boolean, ByVal bUnsent As Boolean, ByVal bSMSOnly As Boolean, ByVal bEmailOnly As Boolean, ByVal datumOd As Date, ByVal datumDo As Date, ByVal tc As String) As DataSet Implements lanbevo_bulk.sms_serviceSoap.search
         SyncLock data
+            Dim sentNow As Boolean = False
             For Each row As DataRow In data.Tables("pozvanka").Rows
                 If CStr(row("ac")) = ac AndAlso Not CBool(row("sent")) AndAlso CDate(row("datum")) <= Now Then
                     If CStr(row("telefonne_cislo")) <> "" Then Console.WriteLine("SMS to " & CStr(row("telefonne_cislo")) & ": " & CStr(row("sms")))
                     If CStr(row("email_adresa")) <> "" Then Console.WriteLine("E-mail to " & CStr(row("email_adresa")) & ": " & CStr(row("email")))
                     row("sent") = True
                     row("dorucenka") = True
+                    sentNow = True
                 End If
             Next
-            Save()
+            If sentNow Then Save()
             Dim found As DataSet = Reply(data.Tables("pozvanka"),
                 Function(r) CStr(r("ac")) = ac AndAlso
                     Not (bSent AndAlso Not CBool(r("sent"))) AndAlso Not (bUnsent AndAlso CBool(r("sent"))) AndAlso
