@@ -326,7 +326,7 @@ Partial Class frmMain
         'DTPDatum
         '
         Me.DTPDatum.CustomFormat = "dd.MM.yyyy"
-        Me.DTPDatum.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
+        Me.DTPDatum.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.DTPDatum.Location = New System.Drawing.Point(12, 122)
         Me.DTPDatum.Name = "DTPDatum"
         Me.DTPDatum.Size = New System.Drawing.Size(154, 20)

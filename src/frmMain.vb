@@ -14,8 +14,12 @@ Public Class frmMain
 
     Protected Overrides Sub OnLoad(ByVal e As System.EventArgs)
         ' Any exception skips every later step, including agreeVerify, and the form keeps its
-        ' designer state.
+        ' designer state; the exception's message is shown.
         Try
+            If Not (System.Net.NetworkInformation.NetworkInterface.GetIsNetworkAvailable()) Then
+                MsgBox("Sieť je nedostupná! Skontrolujte svoje pripojenie!", MsgBoxStyle.Exclamation)
+                Exit Sub
+            End If
             Dim wp1 As New lanbevo_bulk.sms_serviceSoapClient
             Dim bIsVersionOK As Boolean
             bIsVersionOK = wp1.good_version_notifikator(1.0)
@@ -63,13 +67,8 @@ Public Class frmMain
 
             agreeVerify()
 
-            If Not (System.Net.NetworkInformation.NetworkInterface.GetIsNetworkAvailable()) Then
-                MsgBox("Sieť je nedostupná! Skontrolujte svoje pripojenie!", MsgBoxStyle.Exclamation)
-                Exit Sub
-            End If
-
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
 
     End Sub
@@ -306,7 +305,7 @@ Public Class frmMain
 
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
 
     End Sub
@@ -372,16 +371,15 @@ Public Class frmMain
             nazov = cbTypPozvankyID.Text
             sms = txtSMS.Text
             email = txtEmail.Text
-            ' This is an implicit conversion. Non-numeric text throws, and the empty Catch drops
-            ' the save without a message. The Validating handler checks only when focus leaves the
-            ' box.
+            ' This is an implicit conversion. Non-numeric text throws, and the Catch shows the error
+            ' without saving. The Validating handler checks only when focus leaves the box.
             dni = txtDni.Text
             cas = cbHodina.SelectedValue
 
             wp1.save_pozvanka(ac, 0, pkid, nazov, sms, email, dni, cas)
             MsgBox("Šablóna pre pozvánky bola uložená.", MsgBoxStyle.Information)
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
 
     End Sub
@@ -538,6 +536,7 @@ Public Class frmMain
 
         Catch ex As Exception
             Me.Cursor = Cursors.Default
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
             Exit Sub
         Finally
         End Try
@@ -636,7 +635,7 @@ Public Class frmMain
             grdview.AutoResizeColumns()
 
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         Finally
         End Try
 
@@ -682,8 +681,8 @@ Public Class frmMain
             If Not Me.grdview.SelectedRows Is Nothing Then
                 If MsgBox("Skutočne chcete označenú pozvánku zmazať?", MsgBoxStyle.YesNo + 32) = MsgBoxResult.Yes Then
                     Dim wp1 As New lanbevo_bulk.sms_serviceSoapClient
-                    ' The service call runs before the grid removes the row. An exception here is
-                    ' swallowed and the row still leaves the grid.
+                    ' The service call runs before the grid removes the row. An exception here
+                    ' cancels the delete, so the row stays, and its message is shown.
                     wp1.delete_pozvanka_calendar(ac, selectedRowIndex)
                 Else
                     ' Answering No cancels the delete, so the row stays.
@@ -692,7 +691,8 @@ Public Class frmMain
             End If
 
         Catch ex As Exception
-
+            e.Cancel = True
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
 

@@ -41,6 +41,12 @@ Public Class FrmMainTests
         Assert.Equal(0, f.Tab.SelectedIndex)
         Assert.True(f.Tab.TabPages(0).Enabled)
         Assert.Equal(3, f.cbTypPozvankyID2.Items.Count)
+        f.Dispose()
+
+        ' Without the gateway the start reports its error.
+        h.StopGateway()
+        h.form = New frmMain
+        Assert.Equal(1, h.Answering(DialogResult.OK, Sub() h.form.Show()))
     End Sub
 
     <Fact>
@@ -112,6 +118,11 @@ Public Class FrmMainTests
         Assert.Equal("jana@example.sk", queued("email_adresa"))
         Assert.Equal("Pripomíname Vám servisnú prehliadku vozidla.", queued("sms"))
         Assert.Equal("false", queued("sent"))
+
+        ' A failed save is reported, not shown as queued.
+        h.StopGateway()
+        Assert.Equal(1, h.Answering(DialogResult.OK, Sub() f.btnSave.PerformClick()))
+        Assert.Single(h.Rows("pozvanka"))
     End Sub
 
     <Fact>
@@ -165,6 +176,10 @@ Public Class FrmMainTests
         f.txtTC2.Text = "jan@"
         f.btnSearch.PerformClick()
         Assert.Equal("3", Shown(f))
+
+        ' A failed search is reported.
+        h.StopGateway()
+        Assert.Equal(1, h.Answering(DialogResult.OK, Sub() f.btnSearch.PerformClick()))
     End Sub
 
     <Fact>
@@ -186,6 +201,11 @@ Public Class FrmMainTests
         Assert.Equal(1, h.PressDelete(DialogResult.OK, 1))
         Assert.Equal("1,3", Shown(f))
         Assert.Equal(2, h.Rows("pozvanka").Length)
+
+        ' When the gateway's delete fails, the question is followed by the error and the row stays.
+        h.StopGateway()
+        Assert.Equal(2, h.PressDelete(DialogResult.Yes, 0))
+        Assert.Equal("1,3", Shown(f))
     End Sub
 
     <Fact>
@@ -206,7 +226,7 @@ Public Class FrmMainTests
 
         f.txtSMS.Text = "Iný text"
         f.txtDni.Text = "dva"
-        Assert.Equal(0, h.Answering(DialogResult.OK, Sub() f.Button1.PerformClick()))
+        Assert.Equal(1, h.Answering(DialogResult.OK, Sub() f.Button1.PerformClick()))
         Assert.Equal("Pozývame Vás na poradu.", h.Rows("typ").Single(Function(r) r("TypPozvankyID") = "3")("sms"))
     End Sub
 
@@ -216,6 +236,10 @@ Public Class FrmMainTests
         h.ClickTab(f.Tab, 2)
         Assert.Equal(12.5.ToString(), f.lblCredit.Text)
         Assert.Equal("1 SMS = 0,05 EUR", f.lblprice.Text)
+
+        ' Without the gateway the page reports the error.
+        h.StopGateway()
+        Assert.Equal(1, h.Answering(DialogResult.OK, Sub() h.ClickTab(f.Tab, 2)))
     End Sub
 
     <Fact>

@@ -31,6 +31,13 @@ Public Class Harness
         gateway.StandardOutput.ReadLine()
     End Sub
 
+    ' The gateway gone: each later call of the program fails.
+    Sub StopGateway()
+        gateway.Kill()
+        gateway.WaitForExit()
+        gateway = Nothing
+    End Sub
+
     ' A line typed on the stand-in's console: an SMS arriving at the gateway.
     Sub SendSms(ByVal line As String)
         gateway.StandardInput.WriteLine(line)
@@ -105,10 +112,7 @@ Public Class Harness
 
     Public Sub Dispose() Implements IDisposable.Dispose
         If form IsNot Nothing Then form.Dispose()
-        If gateway IsNot Nothing Then
-            gateway.Kill()
-            gateway.WaitForExit()
-        End If
+        If gateway IsNot Nothing Then StopGateway()
         If Directory.Exists(folder) Then Directory.Delete(folder, True)
     End Sub
 End Class
