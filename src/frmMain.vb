@@ -261,10 +261,11 @@ Public Class frmMain
             Me.DTPCas.ValueMember = "pkid"
             Me.DTPCas.DisplayMember = "nazov"
             Me.DTPCas.DataSource = dows.Tables(0)
-            ' The sixth row is preselected. With fewer than six rows this throws, and the Try
-            ' skips nothing further because it is the last step.
+            ' The sixth row is preselected. With fewer than six rows this throws; the Catch shows
+            ' the error and skips nothing further because it is the last step.
             Me.DTPCas.SelectedIndex = 5
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
     Private Sub Tab_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Tab.Click
@@ -352,7 +353,7 @@ Public Class frmMain
                 Me.cbHodina.SelectedValue = ds.Tables(0).Rows(0)("cas")
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
 
     End Sub
@@ -419,7 +420,7 @@ Public Class frmMain
                 Me.DTPCas.SelectedValue = ds.Tables(0).Rows(0)("cas")
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
 

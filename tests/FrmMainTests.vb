@@ -100,6 +100,11 @@ Public Class FrmMainTests
         f.cbDorucenie.SelectedIndex = 0
         Assert.True(f.txtSMSPozvanka.Enabled)
         Assert.False(f.txtemailadresa.Enabled)
+
+        ' Without the gateway the page and the type's fields report the error.
+        h.StopGateway()
+        Assert.Equal(1, h.Answering(DialogResult.OK, Sub() h.ClickTab(f.Tab, 0)))
+        Assert.Equal(1, h.Answering(DialogResult.OK, Sub() f.cbTypPozvankyID2.SelectedIndex = 0))
     End Sub
 
     <Fact>
@@ -228,6 +233,9 @@ Public Class FrmMainTests
         f.txtDni.Text = "dva"
         Assert.Equal(1, h.Answering(DialogResult.OK, Sub() f.Button1.PerformClick()))
         Assert.Equal("Pozývame Vás na poradu.", h.Rows("typ").Single(Function(r) r("TypPozvankyID") = "3")("sms"))
+
+        h.StopGateway()
+        Assert.Equal(1, h.Answering(DialogResult.OK, Sub() f.cbTypPozvankyID.SelectedIndex = 0))
     End Sub
 
     <Fact>
