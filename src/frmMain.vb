@@ -257,10 +257,10 @@ Public Class frmMain
             ' boxes.
             Me.cbDorucenie.SelectedIndex = 0
 
-            Dim dows As DataSet = wp1.get_casy()
+            Dim dsCasy As DataSet = wp1.get_casy()
             Me.DTPCas.ValueMember = "pkid"
             Me.DTPCas.DisplayMember = "nazov"
-            Me.DTPCas.DataSource = dows.Tables(0)
+            Me.DTPCas.DataSource = dsCasy.Tables(0)
             ' The sixth row is preselected. With fewer than six rows this throws; the Catch shows
             ' the error and skips nothing further because it is the last step.
             Me.DTPCas.SelectedIndex = 5
@@ -284,10 +284,10 @@ Public Class frmMain
                 Me.cbTypPozvankyID.DataSource = ds.Tables(0)
                 Me.cbTypPozvankyID.SelectedIndex = 0
 
-                Dim dows As DataSet = wp1.get_casy()
+                Dim dsCasy As DataSet = wp1.get_casy()
                 Me.cbHodina.ValueMember = "pkid"
                 Me.cbHodina.DisplayMember = "nazov"
-                Me.cbHodina.DataSource = dows.Tables(0)
+                Me.cbHodina.DataSource = dsCasy.Tables(0)
                 Me.cbHodina.SelectedIndex = 5
 
                 grdview.Focus()
@@ -428,7 +428,7 @@ Public Class frmMain
         If cbDorucenie.SelectedIndex > -1 Then
             ' 1 means SMS only, 2 means e-mail only and 3 means both. Any other value leaves both
             ' boxes as they are. The same numbers drive the checks and the payload in
-            ' Button2_Click.
+            ' btnSave_Click.
             If cbDorucenie.SelectedValue = 1 Then
                 groupBox(gpSMS, True)
                 groupBox(gpEmail, False)
@@ -458,7 +458,7 @@ Public Class frmMain
         Next
 
     End Sub
-    Private Sub Button2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSave.Click
+    Private Sub btnSave_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSave.Click
 
         If cbTypPozvankyID2.SelectedIndex = -1 Then
             MsgBox("Vyberte typ pozvánky!", MsgBoxStyle.Exclamation)
@@ -601,32 +601,32 @@ Public Class frmMain
                 Me.grdview.AllowUserToAddRows = False
 
                 'nastavenie hodnot
-                Dim rowcount As Double
-                rowcount = Me.grdview.RowCount - 1
-                Me.grdview.Rows(rowcount).Cells("pkid").Value = r("pkid")
+                Dim rowIndex As Double
+                rowIndex = Me.grdview.RowCount - 1
+                Me.grdview.Rows(rowIndex).Cells("pkid").Value = r("pkid")
 
                 'telefonne cislo
                 If r("telefonne_cislo") <> "" And r("email_adresa") = "" Then
-                    Me.grdview.Rows(rowcount).Cells("phone").Value = r("telefonne_cislo")
+                    Me.grdview.Rows(rowIndex).Cells("phone").Value = r("telefonne_cislo")
                 ElseIf r("telefonne_cislo") <> "" And r("email_adresa") <> "" Then
-                    Me.grdview.Rows(rowcount).Cells("phone").Value = r("telefonne_cislo") & " / " & r("email_adresa")
+                    Me.grdview.Rows(rowIndex).Cells("phone").Value = r("telefonne_cislo") & " / " & r("email_adresa")
                 ElseIf r("telefonne_cislo") = "" And r("email_adresa") <> "" Then
-                    Me.grdview.Rows(rowcount).Cells("phone").Value = r("email_adresa")
+                    Me.grdview.Rows(rowIndex).Cells("phone").Value = r("email_adresa")
                 End If
 
 
-                Me.grdview.Rows(rowcount).Cells("dt").Value = r("datum")
-                Me.grdview.Rows(rowcount).Cells("OK").Value = r("sent")
-                Me.grdview.Rows(rowcount).Cells("dorucene").Value = r("dorucenka")
+                Me.grdview.Rows(rowIndex).Cells("dt").Value = r("datum")
+                Me.grdview.Rows(rowIndex).Cells("OK").Value = r("sent")
+                Me.grdview.Rows(rowIndex).Cells("dorucene").Value = r("dorucenka")
 
 
                 If r("sms") <> "" And r("email") = "" Then
                     ' Only LF is removed; any CR stays in the cell text.
-                    Me.grdview.Rows(rowcount).Cells("msg").Value = Replace(r("sms"), Chr(10), "")
+                    Me.grdview.Rows(rowIndex).Cells("msg").Value = Replace(r("sms"), Chr(10), "")
                 ElseIf r("sms") <> "" And r("email") <> "" Then
-                    Me.grdview.Rows(rowcount).Cells("msg").Value = Replace(r("sms") & " / " & r("email"), Chr(10), "")
+                    Me.grdview.Rows(rowIndex).Cells("msg").Value = Replace(r("sms") & " / " & r("email"), Chr(10), "")
                 ElseIf r("sms") = "" And r("email") <> "" Then
-                    Me.grdview.Rows(rowcount).Cells("msg").Value = Replace(r("email"), Chr(10), "")
+                    Me.grdview.Rows(rowIndex).Cells("msg").Value = Replace(r("email"), Chr(10), "")
                 End If
 
 
@@ -662,7 +662,7 @@ Public Class frmMain
     End Sub
 
 
-    Private Sub grdview_UserDeletedRow1(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowEventArgs) Handles grdview.UserDeletedRow
+    Private Sub grdview_UserDeletedRow(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowEventArgs) Handles grdview.UserDeletedRow
     End Sub
 
 
@@ -678,13 +678,13 @@ Public Class frmMain
                 Exit Sub
             End If
 
-            Dim selectedRowIndex As Double = e.Row.Cells(0).Value
+            Dim pkid As Double = e.Row.Cells(0).Value
             If Not Me.grdview.SelectedRows Is Nothing Then
                 If MsgBox("Skutočne chcete označenú pozvánku zmazať?", MsgBoxStyle.YesNo + 32) = MsgBoxResult.Yes Then
                     Dim wp1 As New lanbevo_bulk.sms_serviceSoapClient
                     ' The service call runs before the grid removes the row. An exception here
                     ' cancels the delete, so the row stays, and its message is shown.
-                    wp1.delete_pozvanka_calendar(ac, selectedRowIndex)
+                    wp1.delete_pozvanka_calendar(ac, pkid)
                 Else
                     ' Answering No cancels the delete, so the row stays.
                     e.Cancel = True
