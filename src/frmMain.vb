@@ -622,11 +622,11 @@ Public Class frmMain
 
                 If r("sms") <> "" And r("email") = "" Then
                     ' Only LF is removed; any CR stays in the cell text.
-                    Me.grdview.Rows(rowIndex).Cells("msg").Value = Replace(r("sms"), Chr(10), "")
+                    Me.grdview.Rows(rowIndex).Cells("msg").Value = Replace(r("sms"), vbLf, "")
                 ElseIf r("sms") <> "" And r("email") <> "" Then
-                    Me.grdview.Rows(rowIndex).Cells("msg").Value = Replace(r("sms") & " / " & r("email"), Chr(10), "")
+                    Me.grdview.Rows(rowIndex).Cells("msg").Value = Replace(r("sms") & " / " & r("email"), vbLf, "")
                 ElseIf r("sms") = "" And r("email") <> "" Then
-                    Me.grdview.Rows(rowIndex).Cells("msg").Value = Replace(r("email"), Chr(10), "")
+                    Me.grdview.Rows(rowIndex).Cells("msg").Value = Replace(r("email"), vbLf, "")
                 End If
 
 
@@ -669,18 +669,15 @@ Public Class frmMain
     Private Sub grdview_UserDeletingRow(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowCancelEventArgs) Handles grdview.UserDeletingRow
         Try
 
-            ' Cells(3) is the OK column and Cells(0) is the hidden pkid column, by their order in
-            ' the designer's AddRange. Reordering the columns changes what is checked here and
-            ' what is deleted.
-            If e.Row.Cells(3).Value Then
+            If e.Row.Cells("OK").Value Then
                 MsgBox("Zmazať je možné len neodoslané pozvánky!", MsgBoxStyle.Information)
                 e.Cancel = True
                 Exit Sub
             End If
 
-            Dim pkid As Double = e.Row.Cells(0).Value
+            Dim pkid As Double = e.Row.Cells("pkid").Value
             If Not Me.grdview.SelectedRows Is Nothing Then
-                If MsgBox("Skutočne chcete označenú pozvánku zmazať?", MsgBoxStyle.YesNo + 32) = MsgBoxResult.Yes Then
+                If MsgBox("Skutočne chcete označenú pozvánku zmazať?", MsgBoxStyle.YesNo + MsgBoxStyle.Question) = MsgBoxResult.Yes Then
                     Dim wp1 As New lanbevo_bulk.sms_serviceSoapClient
                     ' The service call runs before the grid removes the row. An exception here
                     ' cancels the delete, so the row stays, and its message is shown.
