@@ -299,9 +299,7 @@ Public Class frmMain
                     Exit Sub
                 End If
                 Dim wp1 As New lanbevo_bulk.sms_serviceSoapClient
-                Dim curr As Double
-                curr = wp1.get_credit(ac)
-                Me.lblCredit.Text = curr
+                Me.lblCredit.Text = wp1.get_credit(ac)
                 Me.lblprice.Text = wp1.get_price(ac)
 
             End If
@@ -313,7 +311,6 @@ Public Class frmMain
 
 
     Sub naplnKombotc(ByRef cmb As ComboBox, ByVal ds As DataSet)
-        Dim str As String = cmb.Text
         For Each x As DataRow In ds.Tables(0).Rows
             cmb.Items.Add(x("nazov"))
         Next
