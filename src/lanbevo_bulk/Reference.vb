@@ -90,14 +90,14 @@ Namespace lanbevo_bulk
          System.ServiceModel.XmlSerializerFormatAttribute()>  _
         Function send_sms(ByVal ac As String, ByVal phone As String, ByVal msg As String) As Double
         
-        ''' <summary>
-        ''' Public and Partial, so members added to this client belong in a separate partial file.
-        ''' </summary>
         <System.ServiceModel.OperationContractAttribute(Action:="http://vp.notify-gateway.example/user_activation", ReplyAction:="*"),  _
          System.ServiceModel.XmlSerializerFormatAttribute()>  _
         Function user_activation(ByVal Hash As String) As String
     End Interface
     
+    ''' <summary>
+    ''' Public and Partial, so members added to this client belong in a separate partial file.
+    ''' </summary>
     <System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "4.0.0.0")>  _
     Public Partial Class sms_serviceSoapClient
